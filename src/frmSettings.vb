@@ -1,0 +1,48 @@
+Imports LibSpacejockWin.Globals.modGlobals
+
+Friend Class frmSettings
+    Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
+        ' Hide keeps the form instance, so Load does not run again on the next show.
+        Me.Hide()
+        My.Application.DoEvents()
+    End Sub
+
+    Private Sub cmdSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSave.Click
+        ' A failing CInt below skips only its own sSet, and the later saves still run.
+        On Error Resume Next
+
+        ' Val reads only a leading number, so "abc" counts as zero and is refused, while CInt
+        ' below parses the whole text.
+        If Val(txtReminderInterval.Text) <= 0 Then
+            MsgBox("Please set the reminder interval to something greater than zero")
+            Exit Sub
+        End If
+        If (Val(txtUTCOffsetHour.Text) < -12) Or (Val(txtUTCOffsetHour.Text) > 12) Then
+            MsgBox("UTC offset must be within the range -12 to 12")
+            Exit Sub
+        End If
+        If (Val(txtUTCOffsetMin.Text) < -30) Or (Val(txtUTCOffsetMin.Text) > 30) Then
+            MsgBox("UTC minutes offset must be within the range -30 to 30")
+            Exit Sub
+        End If
+        cSettings.sSet("Interval", CInt(txtReminderInterval.Text))
+        cSettings.sSet("UTCOffsetHours", CInt(txtUTCOffsetHour.Text))
+        cSettings.sSet("UTCOffsetMins", CInt(txtUTCOffsetMin.Text))
+        cSettings.sSet("MakeNoise", IIf(chkSound.CheckState = System.Windows.Forms.CheckState.Checked, True, False))
+        cSettings.sSet("AlwaysOnTop", IIf(chkAlwaysOnTop.CheckState = System.Windows.Forms.CheckState.Checked, True, False))
+        cSettings.sSet("CallSign", txtCallSign.Text)
+        Me.Hide()
+        My.Application.DoEvents()
+    End Sub
+
+    Private Sub frmSettings_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        Me.Icon = My.Forms.frmMain.Icon
+        ' These defaults match the designer's initial values.
+        txtReminderInterval.Text = Trim(cSettings.sGet("Interval", 600))
+        txtUTCOffsetHour.Text = Trim(cSettings.sGet("UTCOffsetHours", 0))
+        txtUTCOffsetMin.Text = Trim(cSettings.sGet("UTCOffsetMins", 0))
+        chkSound.CheckState = IIf(cSettings.sGet("MakeNoise", False), System.Windows.Forms.CheckState.Checked, System.Windows.Forms.CheckState.Unchecked)
+        chkAlwaysOnTop.CheckState = IIf(cSettings.sGet("AlwaysOnTop", True), System.Windows.Forms.CheckState.Checked, System.Windows.Forms.CheckState.Unchecked)
+        txtCallSign.Text = cSettings.sGet("CallSign", "")
+    End Sub
+End Class
