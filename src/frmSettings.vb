@@ -1,9 +1,9 @@
-Imports LibSpacejockWin.Globals.modGlobals
+Imports LibLorbetoWin.Globals.modGlobals
 
 Friend Class frmSettings
     Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
-        ' Hide keeps the form instance, so Load does not run again on the next show.
-        Me.Hide()
+        ' Close, not Hide: under Mono a hidden dialog leaves the main window disabled.
+        Me.Close()
         My.Application.DoEvents()
     End Sub
 
@@ -31,7 +31,7 @@ Friend Class frmSettings
         cSettings.sSet("MakeNoise", IIf(chkSound.CheckState = System.Windows.Forms.CheckState.Checked, True, False))
         cSettings.sSet("AlwaysOnTop", IIf(chkAlwaysOnTop.CheckState = System.Windows.Forms.CheckState.Checked, True, False))
         cSettings.sSet("CallSign", txtCallSign.Text)
-        Me.Hide()
+        Me.Close()
         My.Application.DoEvents()
     End Sub
 

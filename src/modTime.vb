@@ -1,4 +1,4 @@
-Imports LibSpacejockWin.Globals.modGlobals
+Imports LibLorbetoWin.Globals.modGlobals
 
 Friend Module modTime
     Function UTCTime(ByVal CurrentTime As Date) As Date
