@@ -1,6 +1,5 @@
 ' Stand-in for the maker's library (namespace Spacejock), which no registry serves: only the
 ' classes and members that HamTime2 calls, each doing the real work.
-Imports System.IO
 
 Namespace Spacejock
     Public Class clsText

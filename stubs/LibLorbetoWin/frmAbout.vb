@@ -1,6 +1,5 @@
 ' Stand-in for the maker's library (LibLorbetoWin.frmAbout), which no registry serves: shows the
 ' entry program's name, version and company.
-Imports System.Windows.Forms
 
 Namespace LibLorbetoWin
     Public Class frmAbout

@@ -1,7 +1,5 @@
 ' Stand-in for the maker's library (LibLorbetoWin.frmUpdater), which no registry serves: reads the
 ' newest version from the update site and downloads its installer.
-Imports System.IO
-Imports System.Windows.Forms
 
 Namespace LibLorbetoWin
     Public Class frmUpdater
