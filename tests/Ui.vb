@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Windows.Forms
-
 <Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>Shared test steps: a fresh program state in a temporary profile, and driving the message loop.</summary>
@@ -56,3 +53,12 @@ Module Ui
         Timer.Start()
     End Sub
 End Module
+
+''' <summary>Tests that show the main window; it is closed after each.</summary>
+Public MustInherit Class WindowTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Global.HamTime2.My.Forms.frmMain = Nothing
+    End Sub
+End Class

@@ -1,13 +1,5 @@
-Imports System.IO
-Imports System.Windows.Forms
-Imports Xunit
-
 Public Class frmMainTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Global.HamTime2.My.Forms.frmMain = Nothing
-    End Sub
+    Inherits WindowTests
 
     <Fact>
     Public Sub StartShowsCallsignTimesAndCountdown()

@@ -1,13 +1,5 @@
-Imports System.IO
-Imports System.Windows.Forms
-Imports Xunit
-
 Public Class frmSettingsTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Global.HamTime2.My.Forms.frmMain = Nothing
-    End Sub
+    Inherits WindowTests
 
     Private Sub WhenSettingsShown(ByVal Act As Action(Of frmSettings))
         WhenShown(Function(Shown) TypeOf Shown Is frmSettings, Sub(Shown) Act(DirectCast(Shown, frmSettings)))

@@ -1,5 +1,3 @@
-Imports Xunit
-
 Public Class modTimeTests
     <Theory>
     <InlineData(5, 30, "19:30")>
