@@ -7,9 +7,8 @@ Module Ui
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()))
     End Sub
 
-    ''' <summary>The data folder emptied, the settings and log forgotten and the main window not yet made.</summary>
+    ''' <summary>The data folder emptied and the settings forgotten; WindowTests closes the main window after each test.</summary>
     Function FreshDataFolder() As String
-        Global.HamTime2.My.Forms.frmMain = Nothing
         cSettings = New Spacejock.clsSettings(cLog)
         Dim Folder As String = cSpecialFolders.LocalAppFolderNoVersion()
         If Directory.Exists(Folder) Then Directory.Delete(Folder, True)

@@ -7,7 +7,6 @@ Namespace LibLorbetoWin
 
         Public Sub New()
             Dim lblInfo As New Label
-            lblInfo.Name = "lblInfo"
             lblInfo.Dock = DockStyle.Fill
             lblInfo.TextAlign = Drawing.ContentAlignment.MiddleCenter
             lblInfo.Text = Application.ProductName & vbCrLf & "Version " & Application.ProductVersion & vbCrLf & Application.CompanyName

@@ -18,7 +18,6 @@ Namespace LibLorbetoWin
 
         ''' <summary>Each check's own SuppressForm decides whether the window is shown.</summary>
         Public Sub New(ByVal SuppressForm As Boolean)
-            txtDetails.Name = "txtDetails"
             txtDetails.Multiline = True
             txtDetails.ReadOnly = True
             txtDetails.Dock = DockStyle.Fill
