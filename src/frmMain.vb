@@ -80,6 +80,7 @@ Friend Class frmMain
 
         Dim dlg As New LibLorbetoWin.frmAbout
         dlg.ShowDialog()
+        dlg.Dispose()
 
         If cSettings.sGet("AlwaysOnTop", True) Then MakeTopmost()
 
@@ -111,6 +112,7 @@ Friend Class frmMain
         Dim frm As New frmSettings
         MakeNormal()
         frm.ShowDialog()
+        frm.Dispose()
 
         'save!
         Try
@@ -125,7 +127,7 @@ Friend Class frmMain
         ' A changed interval counts from now rather than from the earlier announcement.
         LastAnn = Now()   'Avoid confusion    
         Call ShowTime()
-        timerHam.Start()
+        If mnuPause.Checked Then lblLeft.Text = "Timer Paused" Else timerHam.Start()
 
     End Sub
 

@@ -8,26 +8,25 @@ Friend Class frmSettings
     End Sub
 
     Private Sub cmdSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSave.Click
-        ' A failing CInt below skips only its own sSet, and the later saves still run.
         On Error Resume Next
 
-        ' Val reads only a leading number, so "abc" counts as zero and is refused, while CInt
-        ' below parses the whole text.
-        If Val(txtReminderInterval.Text) <= 0 Then
+        ' Val reads only a leading number, so "abc" counts as zero and is refused; the checks and
+        ' the saves read the same rounded number.
+        If CInt(Val(txtReminderInterval.Text)) <= 0 Then
             MsgBox("Please set the reminder interval to something greater than zero")
             Exit Sub
         End If
-        If (Val(txtUTCOffsetHour.Text) < -12) Or (Val(txtUTCOffsetHour.Text) > 12) Then
+        If (CInt(Val(txtUTCOffsetHour.Text)) < -12) Or (CInt(Val(txtUTCOffsetHour.Text)) > 12) Then
             MsgBox("UTC offset must be within the range -12 to 12")
             Exit Sub
         End If
-        If (Val(txtUTCOffsetMin.Text) < -30) Or (Val(txtUTCOffsetMin.Text) > 30) Then
+        If (CInt(Val(txtUTCOffsetMin.Text)) < -30) Or (CInt(Val(txtUTCOffsetMin.Text)) > 30) Then
             MsgBox("UTC minutes offset must be within the range -30 to 30")
             Exit Sub
         End If
-        cSettings.sSet("Interval", CInt(txtReminderInterval.Text))
-        cSettings.sSet("UTCOffsetHours", CInt(txtUTCOffsetHour.Text))
-        cSettings.sSet("UTCOffsetMins", CInt(txtUTCOffsetMin.Text))
+        cSettings.sSet("Interval", CInt(Val(txtReminderInterval.Text)))
+        cSettings.sSet("UTCOffsetHours", CInt(Val(txtUTCOffsetHour.Text)))
+        cSettings.sSet("UTCOffsetMins", CInt(Val(txtUTCOffsetMin.Text)))
         cSettings.sSet("MakeNoise", IIf(chkSound.CheckState = System.Windows.Forms.CheckState.Checked, True, False))
         cSettings.sSet("AlwaysOnTop", IIf(chkAlwaysOnTop.CheckState = System.Windows.Forms.CheckState.Checked, True, False))
         cSettings.sSet("CallSign", txtCallSign.Text)
