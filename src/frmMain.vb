@@ -63,8 +63,7 @@ Friend Class frmMain
     ''' exit; shutdown or other close reasons skip that step.
     ''' </summary>
     Private Sub frmMain_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Dim UnloadMode As System.Windows.Forms.CloseReason = eventArgs.CloseReason
-        If UnloadMode = System.Windows.Forms.CloseReason.UserClosing Then
+        If eventArgs.CloseReason = System.Windows.Forms.CloseReason.UserClosing Then
             eventArgs.Cancel = True
             Call ExitProg()
         End If
