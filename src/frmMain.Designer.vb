@@ -25,7 +25,7 @@
     Public WithEvents timerHam As System.Windows.Forms.Timer
     Public WithEvents mnuSettings As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents mnuPause As System.Windows.Forms.ToolStripMenuItem
-    Public WithEvents pbarmnu As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuSeparator As System.Windows.Forms.ToolStripSeparator
     Public WithEvents mnuQuit As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents mnuAbout As System.Windows.Forms.ToolStripMenuItem
@@ -53,7 +53,7 @@
         Me.mnuFile = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuSettings = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuPause = New System.Windows.Forms.ToolStripMenuItem
-        Me.pbarmnu = New System.Windows.Forms.ToolStripSeparator
+        Me.mnuSeparator = New System.Windows.Forms.ToolStripSeparator
         Me.mnuQuit = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuHelp = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuAbout = New System.Windows.Forms.ToolStripMenuItem
@@ -207,7 +207,7 @@
         '
         'mnuFile
         '
-        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSettings, Me.mnuPause, Me.pbarmnu, Me.mnuQuit})
+        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSettings, Me.mnuPause, Me.mnuSeparator, Me.mnuQuit})
         Me.mnuFile.Name = "mnuFile"
         Me.mnuFile.Size = New System.Drawing.Size(44, 24)
         Me.mnuFile.Text = "File"
@@ -224,10 +224,10 @@
         Me.mnuPause.Size = New System.Drawing.Size(152, 24)
         Me.mnuPause.Text = "Pause"
         '
-        'pbarmnu
+        'mnuSeparator
         '
-        Me.pbarmnu.Name = "pbarmnu"
-        Me.pbarmnu.Size = New System.Drawing.Size(149, 6)
+        Me.mnuSeparator.Name = "mnuSeparator"
+        Me.mnuSeparator.Size = New System.Drawing.Size(149, 6)
         '
         'mnuQuit
         '
